@@ -1,0 +1,218 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class Form_select
+    Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(Form_select))
+        Me.Label3 = New System.Windows.Forms.Label
+        Me.MenuStrip1 = New System.Windows.Forms.MenuStrip
+        Me.FileToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.ExitToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.GoToToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.menu_next = New System.Windows.Forms.ToolStripMenuItem
+        Me.menu_back = New System.Windows.Forms.ToolStripMenuItem
+        Me.HelpToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.AboutToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.menu_support = New System.Windows.Forms.ToolStripMenuItem
+        Me.menu_home_page = New System.Windows.Forms.ToolStripMenuItem
+        Me.rdobtn1 = New System.Windows.Forms.RadioButton
+        Me.rdobtn2 = New System.Windows.Forms.RadioButton
+        Me.Label1 = New System.Windows.Forms.Label
+        Me.btn_exit = New System.Windows.Forms.Button
+        Me.btn_back = New System.Windows.Forms.Button
+        Me.btn_next = New System.Windows.Forms.Button
+        Me.MenuStrip1.SuspendLayout()
+        Me.SuspendLayout()
+        '
+        'Label3
+        '
+        Me.Label3.AutoSize = True
+        Me.Label3.Font = New System.Drawing.Font("Microsoft Sans Serif", 26.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label3.Location = New System.Drawing.Point(96, 29)
+        Me.Label3.Name = "Label3"
+        Me.Label3.Size = New System.Drawing.Size(233, 39)
+        Me.Label3.TabIndex = 14
+        Me.Label3.Text = "Noisy Emailer"
+        Me.Label3.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        '
+        'MenuStrip1
+        '
+        Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.FileToolStripMenuItem, Me.GoToToolStripMenuItem, Me.HelpToolStripMenuItem})
+        Me.MenuStrip1.Location = New System.Drawing.Point(0, 0)
+        Me.MenuStrip1.Name = "MenuStrip1"
+        Me.MenuStrip1.Size = New System.Drawing.Size(434, 24)
+        Me.MenuStrip1.TabIndex = 15
+        Me.MenuStrip1.Text = "MenuStrip1"
+        '
+        'FileToolStripMenuItem
+        '
+        Me.FileToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ExitToolStripMenuItem})
+        Me.FileToolStripMenuItem.Name = "FileToolStripMenuItem"
+        Me.FileToolStripMenuItem.Size = New System.Drawing.Size(35, 20)
+        Me.FileToolStripMenuItem.Text = "File"
+        '
+        'ExitToolStripMenuItem
+        '
+        Me.ExitToolStripMenuItem.Name = "ExitToolStripMenuItem"
+        Me.ExitToolStripMenuItem.Size = New System.Drawing.Size(103, 22)
+        Me.ExitToolStripMenuItem.Text = "Exit"
+        '
+        'GoToToolStripMenuItem
+        '
+        Me.GoToToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.menu_next, Me.menu_back})
+        Me.GoToToolStripMenuItem.Name = "GoToToolStripMenuItem"
+        Me.GoToToolStripMenuItem.Size = New System.Drawing.Size(44, 20)
+        Me.GoToToolStripMenuItem.Text = "GoTo"
+        '
+        'menu_next
+        '
+        Me.menu_next.Name = "menu_next"
+        Me.menu_next.Size = New System.Drawing.Size(108, 22)
+        Me.menu_next.Text = "Next"
+        '
+        'menu_back
+        '
+        Me.menu_back.Name = "menu_back"
+        Me.menu_back.Size = New System.Drawing.Size(108, 22)
+        Me.menu_back.Text = "Back"
+        '
+        'HelpToolStripMenuItem
+        '
+        Me.HelpToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.AboutToolStripMenuItem, Me.menu_support, Me.menu_home_page})
+        Me.HelpToolStripMenuItem.Name = "HelpToolStripMenuItem"
+        Me.HelpToolStripMenuItem.Size = New System.Drawing.Size(40, 20)
+        Me.HelpToolStripMenuItem.Text = "Help"
+        '
+        'AboutToolStripMenuItem
+        '
+        Me.AboutToolStripMenuItem.Name = "AboutToolStripMenuItem"
+        Me.AboutToolStripMenuItem.Size = New System.Drawing.Size(204, 22)
+        Me.AboutToolStripMenuItem.Text = "About"
+        '
+        'menu_support
+        '
+        Me.menu_support.Name = "menu_support"
+        Me.menu_support.Size = New System.Drawing.Size(204, 22)
+        Me.menu_support.Text = "Online Support"
+        '
+        'menu_home_page
+        '
+        Me.menu_home_page.Name = "menu_home_page"
+        Me.menu_home_page.Size = New System.Drawing.Size(204, 22)
+        Me.menu_home_page.Text = "Noisy Emailer home page"
+        '
+        'rdobtn1
+        '
+        Me.rdobtn1.AutoSize = True
+        Me.rdobtn1.Location = New System.Drawing.Point(68, 152)
+        Me.rdobtn1.Name = "rdobtn1"
+        Me.rdobtn1.Size = New System.Drawing.Size(122, 17)
+        Me.rdobtn1.TabIndex = 16
+        Me.rdobtn1.TabStop = True
+        Me.rdobtn1.Text = "Speech Recognition"
+        Me.rdobtn1.UseVisualStyleBackColor = True
+        '
+        'rdobtn2
+        '
+        Me.rdobtn2.AutoSize = True
+        Me.rdobtn2.Location = New System.Drawing.Point(68, 173)
+        Me.rdobtn2.Name = "rdobtn2"
+        Me.rdobtn2.Size = New System.Drawing.Size(139, 17)
+        Me.rdobtn2.TabIndex = 17
+        Me.rdobtn2.TabStop = True
+        Me.rdobtn2.Text = "Audio Voice Attachment"
+        Me.rdobtn2.UseVisualStyleBackColor = True
+        '
+        'Label1
+        '
+        Me.Label1.AutoSize = True
+        Me.Label1.Location = New System.Drawing.Point(68, 102)
+        Me.Label1.Name = "Label1"
+        Me.Label1.Size = New System.Drawing.Size(194, 13)
+        Me.Label1.TabIndex = 18
+        Me.Label1.Text = "How would you like to send your Email?"
+        '
+        'btn_exit
+        '
+        Me.btn_exit.Location = New System.Drawing.Point(12, 238)
+        Me.btn_exit.Name = "btn_exit"
+        Me.btn_exit.Size = New System.Drawing.Size(75, 23)
+        Me.btn_exit.TabIndex = 21
+        Me.btn_exit.Text = "Exit"
+        Me.btn_exit.UseVisualStyleBackColor = True
+        '
+        'btn_back
+        '
+        Me.btn_back.BackColor = System.Drawing.SystemColors.Control
+        Me.btn_back.Location = New System.Drawing.Point(254, 238)
+        Me.btn_back.Name = "btn_back"
+        Me.btn_back.Size = New System.Drawing.Size(75, 23)
+        Me.btn_back.TabIndex = 20
+        Me.btn_back.Text = "Back"
+        Me.btn_back.UseVisualStyleBackColor = False
+        '
+        'btn_next
+        '
+        Me.btn_next.Location = New System.Drawing.Point(347, 238)
+        Me.btn_next.Name = "btn_next"
+        Me.btn_next.Size = New System.Drawing.Size(75, 23)
+        Me.btn_next.TabIndex = 19
+        Me.btn_next.Text = "Next"
+        Me.btn_next.UseVisualStyleBackColor = True
+        '
+        'Form_select
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.ClientSize = New System.Drawing.Size(434, 273)
+        Me.Controls.Add(Me.btn_exit)
+        Me.Controls.Add(Me.btn_back)
+        Me.Controls.Add(Me.btn_next)
+        Me.Controls.Add(Me.Label1)
+        Me.Controls.Add(Me.rdobtn2)
+        Me.Controls.Add(Me.rdobtn1)
+        Me.Controls.Add(Me.Label3)
+        Me.Controls.Add(Me.MenuStrip1)
+        Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
+        Me.Name = "Form_select"
+        Me.Text = "Noisy Emailer - STEP 2"
+        Me.MenuStrip1.ResumeLayout(False)
+        Me.MenuStrip1.PerformLayout()
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
+    Friend WithEvents FileToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ExitToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents GoToToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents menu_next As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents menu_back As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HelpToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AboutToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents menu_support As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents menu_home_page As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents rdobtn1 As System.Windows.Forms.RadioButton
+    Friend WithEvents rdobtn2 As System.Windows.Forms.RadioButton
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents btn_exit As System.Windows.Forms.Button
+    Friend WithEvents btn_back As System.Windows.Forms.Button
+    Friend WithEvents btn_next As System.Windows.Forms.Button
+End Class
