@@ -206,6 +206,7 @@ Partial Class Form2
         '
         'Timer1
         '
+        Me.Timer1.Enabled = True
         Me.Timer1.Interval = 3000
         '
         'Form2

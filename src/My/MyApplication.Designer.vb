@@ -13,7 +13,7 @@ Namespace My
 
         <Global.System.Diagnostics.DebuggerStepThroughAttribute()> _
         Protected Overrides Sub OnCreateMainForm()
-            Me.MainForm = Global.WindowsApplication2.login1
+            Me.MainForm = Global.WindowsApplication2.Form2
         End Sub
 
         <Global.System.Diagnostics.DebuggerStepThroughAttribute()> _

@@ -1,0 +1,41 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class SplashScreen1
+    Inherits System.Windows.Forms.Form
+
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.ApplicationTitle = New System.Windows.Forms.Label()
+        Me.Version = New System.Windows.Forms.Label()
+        Me.SuspendLayout()
+        '
+        'ApplicationTitle
+        '
+        Me.ApplicationTitle.Font = New System.Drawing.Font("Microsoft Sans Serif", 18.0!, System.Drawing.FontStyle.Bold)
+        Me.ApplicationTitle.Location = New System.Drawing.Point(12, 30)
+        Me.ApplicationTitle.Name = "ApplicationTitle"
+        Me.ApplicationTitle.Size = New System.Drawing.Size(336, 40)
+        Me.ApplicationTitle.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        '
+        'Version
+        '
+        Me.Version.Location = New System.Drawing.Point(12, 80)
+        Me.Version.Name = "Version"
+        Me.Version.Size = New System.Drawing.Size(336, 20)
+        Me.Version.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        '
+        'SplashScreen1
+        '
+        Me.ClientSize = New System.Drawing.Size(360, 130)
+        Me.ControlBox = False
+        Me.Controls.Add(Me.Version)
+        Me.Controls.Add(Me.ApplicationTitle)
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
+        Me.Name = "SplashScreen1"
+        Me.ShowInTaskbar = False
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.ResumeLayout(False)
+
+    End Sub
+    Friend WithEvents ApplicationTitle As System.Windows.Forms.Label
+    Friend WithEvents Version As System.Windows.Forms.Label
+End Class
