@@ -20,11 +20,11 @@ Friend Class Started
         Process = System.Diagnostics.Process.Start(info)
     End Sub
 
-    ''' <summary>The id of the program's visible window whose title matches, once it shows.</summary>
+    ''' <summary>The id of the visible window whose title matches, once it shows (the tests hide their own).</summary>
     Function Window(ByVal title As String, Optional ByVal seconds As Integer = 30) As String
         Dim deadline = DateTime.Now.AddSeconds(seconds)
         Do
-            Dim found = Shell("xdotool", $"search --pid {Process.Id} --onlyvisible --name ""{title}""")
+            Dim found = Shell("xdotool", $"search --onlyvisible --name ""{title}""")
             If found <> "" Then Return found.Split(ControlChars.Lf)(0)
             Thread.Sleep(200)
         Loop Until DateTime.Now > deadline OrElse Process.HasExited
@@ -33,10 +33,24 @@ Friend Class Started
 
     ''' <summary>Clicks the middle of the control or window whose text matches, as a user does.</summary>
     Sub Click(ByVal text As String)
-        Dim id = Window(text)
-        Dim size = Shell("xdotool", "getwindowgeometry --shell " & id).Split(ControlChars.Lf).
-            ToDictionary(Function(line) line.Split("="c)(0), Function(line) CInt(line.Split("="c)(1)))
-        Shell("xdotool", $"mousemove --window {id} {size("WIDTH") \ 2} {size("HEIGHT") \ 2} click 1")
+        Dim place = Shell("xwininfo", "-id " & Window(text)).Split(ControlChars.Lf).Where(Function(line) line.Contains(":")).
+            ToDictionary(Function(line) line.Split(":"c)(0).Trim(), Function(line) line.Split(":"c)(1).Trim())
+        Dim x = CInt(place("Absolute upper-left X")) + CInt(place("Width")) \ 2
+        Dim y = CInt(place("Absolute upper-left Y")) + CInt(place("Height")) \ 2
+        Shell("xdotool", $"mousemove {x} {y} click 1")
+        Thread.Sleep(500)
+    End Sub
+
+    ''' <summary>Types into the focused field, then presses the keys given (such as Tab).</summary>
+    Sub Type(ByVal text As String, Optional ByVal keys As String = "")
+        Shell("xdotool", $"type --delay 20 ""{text}""")
+        If keys <> "" Then Shell("xdotool", "key --delay 50 " & keys)
+    End Sub
+
+    ''' <summary>Answers the trial check's message on a first run with OK.</summary>
+    Sub AnswerTrial()
+        Window("^WindowsApplication2$")
+        Click("^OK$")
     End Sub
 
     Function Ended(Optional ByVal seconds As Integer = 15) As Boolean

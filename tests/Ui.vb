@@ -9,7 +9,8 @@ Imports WindowsApplication2.My
 ''' Runs a test's steps on a thread of their own with a message loop's context, so that each test
 ''' gets fresh default instances of the forms, behind the Install Program's registry key (in a
 ''' registry of the tests' own) and an empty folder standing for the drive's parent as the current
-''' directory. Every message box shown is answered with OK and recorded as "title: message".
+''' directory. Every message box shown is answered with OK and recorded as "title: message"; at the
+''' end the forms are hidden, so that they cover no window of a program started later.
 ''' </summary>
 Friend Module Ui
     Public ReadOnly Root As String = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", ".."))
@@ -56,7 +57,14 @@ Friend Module Ui
                     Using answer As New System.Windows.Forms.Timer With {.Interval = 100}
                         AddHandler answer.Tick, AddressOf AnswerBoxes
                         answer.Start()
-                        steps()
+                        Try
+                            steps()
+                        Finally
+                            For Each form In Application.OpenForms.Cast(Of Form)().ToList()
+                                form.Hide()
+                            Next
+                            Application.DoEvents()
+                        End Try
                     End Using
                 Catch ex As Exception
                     failure = ExceptionDispatchInfo.Capture(ex)

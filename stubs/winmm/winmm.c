@@ -76,9 +76,10 @@ int mciSendStringA(const char *command, char *return_string, int return_length, 
     if (sscanf(command, "%31s %127s %n", verb, device, &used) < 2)
         return MCIERR_UNRECOGNIZED_COMMAND;
     if (!strcasecmp(verb, "open")) {
-        char type[32], name[128];
-        if (strcasecmp(device, "new") || sscanf(command + used, "type %31s alias %127s", type, name) != 2
-            || strcasecmp(type, "waveaudio"))
+        char type_word[32], type[32], alias_word[32], name[128];
+        if (strcasecmp(device, "new")
+            || sscanf(command + used, "%31s %31s %31s %127s", type_word, type, alias_word, name) != 4
+            || strcasecmp(type_word, "type") || strcasecmp(type, "waveaudio") || strcasecmp(alias_word, "alias"))
             return MCIERR_UNRECOGNIZED_COMMAND;
         strcpy(alias, name);
         is_open = 1;
