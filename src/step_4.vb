@@ -39,9 +39,10 @@ Public Class step_4
     End Sub
 
     Private Sub btn_finish_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_finish.Click
-        ' The path is read from the data form's text box. The file must be deleted before End,
-        ' because End stops the program at once.
-        My.Computer.FileSystem.DeleteFile(data.txt_data1.Text)
+        ' The path is read from the data form's text box; it is empty after the dictation path,
+        ' which records nothing. The file must be deleted before End, because End stops the
+        ' program at once.
+        If data.txt_data1.Text <> "" Then My.Computer.FileSystem.DeleteFile(data.txt_data1.Text)
         End
     End Sub
 

@@ -1,3 +1,4 @@
+Imports System.Collections.Concurrent
 Imports System.Reflection
 Imports System.Runtime.ExceptionServices
 Imports System.Threading
@@ -6,15 +7,33 @@ Imports WindowsApplication2.My
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 ''' <summary>
-''' Runs a test's steps on a thread of their own with a message loop's context, so that each test
-''' gets fresh default instances of the forms, behind the Install Program's registry key (in a
-''' registry of the tests' own) and an empty folder standing for the drive's parent as the current
-''' directory. Every message box shown is answered with OK and recorded as "title: message"; at the
+''' Runs a test's steps on a thread of their own, so that each test gets fresh default instances
+''' of the forms, behind the Install Program's registry key (in a registry of the tests' own) and
+''' an empty folder standing for the drive's parent as the current directory. Every message box shown is answered with OK and recorded as "title: message"; at the
 ''' end the forms are hidden, so that they cover no window of a program started later.
 ''' </summary>
 Friend Module Ui
     Public ReadOnly Root As String = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", ".."))
     Public ReadOnly Boxes As New List(Of String)
+    Private ReadOnly Posted As New LoopContext()
+
+    ''' <summary>What is posted to the test's thread, kept until it pumps.</summary>
+    Private Class LoopContext
+        Inherits SynchronizationContext
+        Public ReadOnly Queue As New ConcurrentQueue(Of Action)
+
+        Public Overrides Sub Post(ByVal callback As SendOrPostCallback, ByVal state As Object)
+            Queue.Enqueue(Sub() callback(state))
+        End Sub
+    End Class
+
+    ''' <summary>
+    ''' Makes what is posted to this thread run when it pumps, as the program's message loop does.
+    ''' (The context that Mono sets when a form is made posts to the first thread that made one.)
+    ''' </summary>
+    Sub PostHere()
+        SynchronizationContext.SetSynchronizationContext(Posted)
+    End Sub
 
     Public ReadOnly Property Wizard As MyProject.MyForms
         Get
@@ -52,7 +71,6 @@ Friend Module Ui
                     Directory.CreateDirectory(Path.Combine(drive, "C:"))
                     Shell("ln", "-s C: c:", drive)
                     Directory.SetCurrentDirectory(drive)
-                    SynchronizationContext.SetSynchronizationContext(New WindowsFormsSynchronizationContext())
                     Boxes.Clear()
                     Using answer As New System.Windows.Forms.Timer With {.Interval = 100}
                         AddHandler answer.Tick, AddressOf AnswerBoxes
@@ -87,9 +105,13 @@ Friend Module Ui
     ''' <summary>Lets the message loop run until the condition holds or the time is up.</summary>
     Function Pump(ByVal until As Func(Of Boolean), Optional ByVal seconds As Double = 10) As Boolean
         Dim deadline = DateTime.Now.AddSeconds(seconds)
+        Dim callback As Action = Nothing
         Do Until until()
             If DateTime.Now > deadline Then Return False
             Application.DoEvents()
+            Do While Posted.Queue.TryDequeue(callback)
+                callback()
+            Loop
             Thread.Sleep(20)
         Loop
         Return True
