@@ -47,10 +47,8 @@ Public Class AudioTests
         Run(Sub()
                 Wizard.step_3.Show()
                 Wizard.step_3.box_to.Text = "you@receiver.example"
-                Dim before = Mailbox.Count()
-                Wizard.step_3.btn_send.PerformClick()
+                Assert.Null(Mailbox.Delivered(Sub() Wizard.step_3.btn_send.PerformClick()))
                 Assert.EndsWith(": You have not entered your email address in the 'FROM' field", Assert.Single(Boxes))
-                Assert.Equal(before, Mailbox.Count())
             End Sub)
     End Sub
 

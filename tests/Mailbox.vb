@@ -2,10 +2,6 @@
 Friend Module Mailbox
     Public ReadOnly Folder As String = Path.Combine(If(Environment.GetEnvironmentVariable("NOISY_MAILDIR"), "/var/tmp/noisy-emailer-mail"), "new")
 
-    Function Count() As Integer
-        Return Directory.GetFiles(Folder).Length
-    End Function
-
     ''' <summary>The one message that the action delivered, as received; Nothing when none was.</summary>
     Function Delivered(ByVal action As Action) As String
         Dim before = Directory.GetFiles(Folder)

@@ -47,7 +47,7 @@ Friend Class Started
         If keys <> "" Then Shell("xdotool", "key --delay 50 " & keys)
     End Sub
 
-    ''' <summary>Answers the trial check's message on a first run with OK.</summary>
+    ''' <summary>Answers the trial check's message of the runs left with OK.</summary>
     Sub AnswerTrial()
         Window("^WindowsApplication2$")
         Click("^OK$")

@@ -36,8 +36,7 @@ Public Class TrialTests
     <Fact>
     Sub NoRunsLeftExpiresAndEndsTheProgram()
         Using program As New Started(prepare:=Counts(0, "0"))
-            program.Window("^WindowsApplication2$")
-            program.Click("^OK$")
+            program.AnswerTrial()
             Assert.NotEmpty(program.Window("^Noisy Emailer - TRIAL EXPIRED$"))
             program.Click("^OK$")
             Assert.True(program.Ended())
