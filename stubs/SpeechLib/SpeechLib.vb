@@ -72,18 +72,16 @@ Public Class SpSharedRecoContext
     Private Class DictationGrammar
         Implements ISpeechRecoGrammar
         Private ReadOnly Context As SpSharedRecoContext
-        Private Loaded As Boolean
 
         Public Sub New(ByVal Context As SpSharedRecoContext)
             Me.Context = Context
         End Sub
 
+        ' Nothing to load here: every line heard is a phrase.
         Public Sub DictationLoad() Implements ISpeechRecoGrammar.DictationLoad
-            Loaded = True
         End Sub
 
         Public Sub DictationSetState(ByVal State As SpeechRuleState) Implements ISpeechRecoGrammar.DictationSetState
-            If Not Loaded Then Throw New InvalidOperationException("The dictation grammar is not loaded.")
             Context.SetListening(State = SpeechRuleState.SGDSActive)
         End Sub
     End Class
