@@ -109,7 +109,7 @@ Public Class AudioTests
             program.Window("^NoisyEmailer - SUCCESS!$")
             program.Click("^OK$")
             program.Click("^Finish$")
-            Assert.True(program.Ended())
+            Assert.Equal(Of Integer?)(0, program.Ended())
             Assert.False(File.Exists(Recording))
         End Using
     End Sub

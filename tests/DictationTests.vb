@@ -83,7 +83,7 @@ Public Class DictationTests
             program.Window("^NoisyEmailer - SUCCESS!$")
             program.Click("^OK$")
             program.Click("^Finish$")
-            Assert.True(program.Ended())
+            Assert.Equal(Of Integer?)(0, program.Ended())
         End Using
     End Sub
 End Class

@@ -48,11 +48,14 @@ Public Class NavigationTests
     End Sub
 
     <Fact>
-    Sub ExitEndsTheProgram()
+    Sub ExitFromAStepEndsTheProgramCleanly()
         Using program As New Started()
             program.AnswerTrial()
+            program.Click("^MenuStrip1$", x:=70) ' GoTo
+            program.Click("^MenuStrip1$", x:=70, y:=39) ' its Next, in the menu opened below it
+            Assert.NotEmpty(program.Window("^Noisy Emailer - STEP 3$"))
             program.Click("^Exit$")
-            Assert.True(program.Ended())
+            Assert.Equal(Of Integer?)(0, program.Ended())
         End Using
     End Sub
 End Class

@@ -31,12 +31,15 @@ Friend Class Started
         Throw New TimeoutException("No window " & title)
     End Function
 
-    ''' <summary>Clicks the middle of the control or window whose text matches, as a user does.</summary>
-    Sub Click(ByVal text As String)
+    ''' <summary>
+    ''' Clicks the middle of the control or window whose text matches, as a user does, or the point
+    ''' given from its upper-left corner (a menu's items have no window of their own).
+    ''' </summary>
+    Sub Click(ByVal text As String, Optional ByVal x As Integer = -1, Optional ByVal y As Integer = -1)
         Dim place = Shell("xwininfo", "-id " & Window(text)).Split(ControlChars.Lf).Where(Function(line) line.Contains(":")).
             ToDictionary(Function(line) line.Split(":"c)(0).Trim(), Function(line) line.Split(":"c)(1).Trim())
-        Dim x = CInt(place("Absolute upper-left X")) + CInt(place("Width")) \ 2
-        Dim y = CInt(place("Absolute upper-left Y")) + CInt(place("Height")) \ 2
+        x = CInt(place("Absolute upper-left X")) + If(x < 0, CInt(place("Width")) \ 2, x)
+        y = CInt(place("Absolute upper-left Y")) + If(y < 0, CInt(place("Height")) \ 2, y)
         Shell("xdotool", $"mousemove {x} {y} click 1")
         Thread.Sleep(500)
     End Sub
@@ -53,8 +56,10 @@ Friend Class Started
         Click("^OK$")
     End Sub
 
-    Function Ended(Optional ByVal seconds As Integer = 15) As Boolean
-        Return Process.WaitForExit(seconds * 1000)
+    ''' <summary>The program's exit code once it has ended, or Nothing while it goes on.</summary>
+    Function Ended(Optional ByVal seconds As Integer = 15) As Integer?
+        If Process.WaitForExit(seconds * 1000) Then Return Process.ExitCode
+        Return Nothing
     End Function
 
     Sub Dispose() Implements IDisposable.Dispose

@@ -29,7 +29,7 @@ Public Class TrialTests
         Using program As New Started(prepare:=Counts(12, "15"))
             Assert.NotEmpty(program.Window("^Noisy Emailer - ERROR$"))
             program.Click("^OK$")
-            Assert.True(program.Ended())
+            Assert.Equal(Of Integer?)(0, program.Ended())
         End Using
     End Sub
 
@@ -39,7 +39,7 @@ Public Class TrialTests
             program.AnswerTrial()
             Assert.NotEmpty(program.Window("^Noisy Emailer - TRIAL EXPIRED$"))
             program.Click("^OK$")
-            Assert.True(program.Ended())
+            Assert.Equal(Of Integer?)(0, program.Ended())
         End Using
     End Sub
 
@@ -48,7 +48,7 @@ Public Class TrialTests
         Using program As New Started(installed:=False)
             Assert.NotEmpty(program.Window("^Noisy Emailer - Invalid Setup$"))
             program.Click("^OK$")
-            Assert.True(program.Ended())
+            Assert.Equal(Of Integer?)(0, program.Ended())
             Assert.False(File.Exists(Path.Combine(program.Folder, "C:", "system.dll")))
         End Using
     End Sub
