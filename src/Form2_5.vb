@@ -29,11 +29,15 @@ Public Class Form2_5
         Dim strPathofDocs As String = GetShortName(My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\noisy_emailer")
         ' Next reads this path later, and only goes on once a file exists there.
         data.txt_data1.Text = strPathofDocs & "\audio_voice_attachment.wav"
-        mciSendString("save recsound " & data.txt_data1.Text, "", 0, 0)
+        Dim saved As Integer = mciSendString("save recsound " & data.txt_data1.Text, "", 0, 0)
         ' Closing frees the alias, so the next RECORD can open "recsound" again.
         mciSendString("close recsound", "", 0, 0)
         Button2.Enabled = False
         Button1.Text = "RECORD"
+        If saved <> 0 Then
+            MsgBox("Your recording could not be saved.", , "Noisy Emailer - ERROR")
+            Exit Sub
+        End If
         ' This is set to "1" after a save and reset to "0" each time the form loads.
         data.txt_data5.Text = "1"
     End Sub

@@ -105,7 +105,7 @@ Public Class Form_sr
 
     ''' <summary>
     ''' Stop stays disabled while a phrase is still being heard. OnReco turns it back on once the
-    ''' phrase is final.
+    ''' phrase is final, or OnFalseReco once it is rejected.
     ''' </summary>
     Private Sub OnHypo(ByVal StreamNumber As Integer, ByVal StreamPosition As Object, ByVal Result As SpeechLib.ISpeechRecoResult) Handles RecoContext.Hypothesis
         Try
@@ -150,6 +150,13 @@ Public Class Form_sr
             MsgBox("An error has occured. The error returned was: " & ex.Message, MsgBoxStyle.OkOnly, "Noisy Emailer - ERROR")
         End Try
 
+    End Sub
+
+    ''' <summary>
+    ''' What was heard was not taken as a phrase (noise, say), so no Recognition follows.
+    ''' </summary>
+    Private Sub OnFalseReco(ByVal StreamNumber As Integer, ByVal StreamPosition As Object, ByVal Result As SpeechLib.ISpeechRecoResult) Handles RecoContext.FalseRecognition
+        btnStop.Enabled = True
     End Sub
 
     Private Sub btn_next_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_next.Click

@@ -56,7 +56,9 @@ Public Class sr_email
             End If
 
             SMTPserver.UseDefaultCredentials = False
-            SMTPserver.Credentials = New Net.NetworkCredential("sender@product.example", "YOUR_SMTP_PASSWORD")
+            ' The account is read from the program's settings (App.config), and sent only over TLS.
+            SMTPserver.Credentials = New Net.NetworkCredential(Configuration.ConfigurationManager.AppSettings("sr_email.SmtpUser"), Configuration.ConfigurationManager.AppSettings("sr_email.SmtpPassword"))
+            SMTPserver.EnableSsl = True
             SMTPserver.Host = "mail.product.example"
             SMTPserver.Port = "25"
 
@@ -65,12 +67,18 @@ Public Class sr_email
             If box_attachment.Text = "" Then
             Else
                 attachment = box_attachment.Text()
-                ' The file is opened here, so a missing path throws and reaches the Catch. The
-                ' content type is text/plain whatever the file.
-                mail.Attachments.Add(New Attachment(attachment, System.Net.Mime.MediaTypeNames.Text.Plain))
+                ' The file is opened here, so a missing path throws and reaches the Catch. Any
+                ' kind of file may be chosen, so it goes as binary data.
+                mail.Attachments.Add(New Attachment(attachment, System.Net.Mime.MediaTypeNames.Application.Octet))
             End If
 
-            SMTPserver.Send(mail)
+            Try
+                SMTPserver.Send(mail)
+            Finally
+                ' Closes the attached file and the connection, whether or not the send succeeded.
+                mail.Dispose()
+                SMTPserver.Dispose()
+            End Try
 
             MsgBox("Email successfully sent to: " + to1 + ", " + cc, , "NoisyEmailer - SUCCESS!")
 

@@ -59,7 +59,9 @@ Public Class step_3
             End If
 
             oSmtp.UseDefaultCredentials = False
-            oSmtp.Credentials = New System.Net.NetworkCredential("mailer@audiomail.example", "<password>")
+            ' The account is read from the program's settings (App.config), and sent only over TLS.
+            oSmtp.Credentials = New System.Net.NetworkCredential(Configuration.ConfigurationManager.AppSettings("step_3.SmtpUser"), Configuration.ConfigurationManager.AppSettings("step_3.SmtpPassword"))
+            oSmtp.EnableSsl = True
             oSmtp.Host = "mail.audiomail.example"
             ' The string is converted to Integer when assigned.
             oSmtp.Port = "25"
@@ -73,12 +75,18 @@ Public Class step_3
             'If they want to add an additional attachment, then add it in!
             If box_attachment.Text <> "" Then
                 attachment_file_in4 = box_attachment.Text
-                oMsg.Attachments.Add(New Attachment(attachment_file_in4, "text/plain"))
+                oMsg.Attachments.Add(New Attachment(attachment_file_in4, "application/octet-stream"))
             End If
 
             ' A missing or locked file throws here, before anything is sent.
-            oMsg.Attachments.Add(New Attachment(attachment_file_in3, "text/plain"))
-            oSmtp.Send(oMsg)
+            oMsg.Attachments.Add(New Attachment(attachment_file_in3, "audio/wav"))
+            Try
+                oSmtp.Send(oMsg)
+            Finally
+                ' Closes the attached files and the connection, whether or not the send succeeded.
+                oMsg.Dispose()
+                oSmtp.Dispose()
+            End Try
             MsgBox("Email successfully sent to: " & to_email & ", " & cc_email, , "NoisyEmailer - SUCCESS!")
             btn_send.Enabled = True
             btn_send.Text = "SEND"

@@ -1,4 +1,4 @@
-''' <summary>The Maildir that stubs/mail-server delivers into.</summary>
+''' <summary>The Maildir that stubs/mail-server delivers into: it takes mail only over TLS.</summary>
 Friend Module Mailbox
     Public ReadOnly Folder As String = Path.Combine(If(Environment.GetEnvironmentVariable("NOISY_MAILDIR"), "/var/tmp/noisy-emailer-mail"), "new")
 

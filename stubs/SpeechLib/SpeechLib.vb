@@ -1,7 +1,7 @@
 ' Stand-in for SpeechLib, the Windows speech API's interop types, which this machine lacks. It holds
 ' only the members that Form_sr uses. Its microphone is the program's standard input: while
 ' dictation is active, each line read is a phrase heard, raised as Hypothesis and then Recognition
-' on the thread that created the context.
+' on the thread that created the context. A blank line is noise: Hypothesis, then FalseRecognition.
 
 Public Enum SpeechRuleState
     SGDSInactive = 0
@@ -31,6 +31,7 @@ End Class
 Public Class SpSharedRecoContext
     Public Event Hypothesis(ByVal StreamNumber As Integer, ByVal StreamPosition As Object, ByVal Result As ISpeechRecoResult)
     Public Event Recognition(ByVal StreamNumber As Integer, ByVal StreamPosition As Object, ByVal RecognitionType As SpeechRecognitionType, ByVal Result As ISpeechRecoResult)
+    Public Event FalseRecognition(ByVal StreamNumber As Integer, ByVal StreamPosition As Object, ByVal Result As ISpeechRecoResult)
 
     ' Without a message loop (no context on the creating thread) the events come on the pool.
     Private ReadOnly Creator As SynchronizationContext = If(SynchronizationContext.Current, New SynchronizationContext())
@@ -66,7 +67,11 @@ Public Class SpSharedRecoContext
 
     Private Sub Hear(ByVal Heard As Object)
         RaiseEvent Hypothesis(1, 0, Heard)
-        RaiseEvent Recognition(1, 0, SpeechRecognitionType.SRTStandard, Heard)
+        If CType(Heard, ISpeechPhraseInfo).GetText().Trim() = "" Then
+            RaiseEvent FalseRecognition(1, 0, Heard)
+        Else
+            RaiseEvent Recognition(1, 0, SpeechRecognitionType.SRTStandard, Heard)
+        End If
     End Sub
 
     Private Class DictationGrammar
