@@ -23,22 +23,22 @@ Public Class Form2
     ''' <summary>
     ''' On .NET Framework, starting a process with a URL opens it in the default browser.
     ''' </summary>
-    Private Sub OnlineSupportToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles menu_support.Click
-        Dim Lwp As New Process()
-        Lwp.StartInfo.FileName = "http://speakmail.example/support"
-        Lwp.Start()
+    Private Sub menu_support_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles menu_support.Click
+        Dim browser As New Process()
+        browser.StartInfo.FileName = "http://speakmail.example/support"
+        browser.Start()
     End Sub
 
-    Private Sub NoisyEmailerHomePageToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles menu_home_page.Click
-        Dim Lwp As New Process()
-        Lwp.StartInfo.FileName = "http://speakmail.example"
-        Lwp.Start()
+    Private Sub menu_home_page_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles menu_home_page.Click
+        Dim browser As New Process()
+        browser.StartInfo.FileName = "http://speakmail.example"
+        browser.Start()
     End Sub
 
-    Private Sub LinkLabel1_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles theLink.LinkClicked
-        Dim Lwp As New Process()
-        Lwp.StartInfo.FileName = "http://speakmail.example"
-        Lwp.Start()
+    Private Sub theLink_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles theLink.LinkClicked
+        Dim browser As New Process()
+        browser.StartInfo.FileName = "http://speakmail.example"
+        browser.Start()
     End Sub
 
     Private Sub Form2_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load

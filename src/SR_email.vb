@@ -33,9 +33,9 @@ Public Class sr_email
             to1 = box_to.Text
             cc = box_cc.Text
             subject = box_subject.Text
-            ' The dictated text is read from FORM_Sr.txtBox at send time. With no CC the greeting
+            ' The dictated text is read from Form_sr.txtBox at send time. With no CC the greeting
             ' ends in ", ".
-            body = vbNewLine + "Dear " + box_to.Text + ", " + box_cc.Text + vbNewLine + vbNewLine + box_from.Text + " has just sent you an email." & vbNewLine & "His/Her message is below." & vbNewLine & vbNewLine & vbNewLine & vbNewLine & "'" + FORM_Sr.txtBox.Text _
+            body = vbNewLine + "Dear " + box_to.Text + ", " + box_cc.Text + vbNewLine + vbNewLine + box_from.Text + " has just sent you an email." & vbNewLine & "His/Her message is below." & vbNewLine & vbNewLine & vbNewLine & vbNewLine & "'" + Form_sr.txtBox.Text _
             + "'" + vbNewLine + vbNewLine + "Email sent by Noisy Emailer. [http://product.example]" & vbNewLine & "Email scanned for viruses and spyware by PelbeRix" _
                 + vbNewLine + vbNewLine + "***END OF MESSAGE***"
 
@@ -141,7 +141,7 @@ Public Class sr_email
         link.Start()
     End Sub
 
-    Private Sub step_3_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub sr_email_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Dim BackgroundWorker_run As Boolean = False
 
@@ -161,7 +161,7 @@ Public Class sr_email
     End Sub
 
 
-    Private Sub OpenFileDialog1_FileOk(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles openFD.FileOk
+    Private Sub openFD_FileOk(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles openFD.FileOk
 
     End Sub
 
@@ -193,7 +193,7 @@ Public Class sr_email
     ''' Other steps are only hidden, so closing this window ends the whole program here rather than
     ''' leaving hidden forms running.
     ''' </summary>
-    Private Sub step_3_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub sr_email_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
 
         End
 

@@ -29,7 +29,7 @@ Public Class step_4
         mypro.Start()
     End Sub
 
-    Private Sub step_3_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub step_4_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
     End Sub
 
