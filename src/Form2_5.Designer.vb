@@ -20,9 +20,9 @@ Partial Class Form2_5
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(Form2_5))
-        Me.Button1 = New System.Windows.Forms.Button()
-        Me.Button2 = New System.Windows.Forms.Button()
-        Me.Button3 = New System.Windows.Forms.Button()
+        Me.btn_record = New System.Windows.Forms.Button()
+        Me.btn_stop = New System.Windows.Forms.Button()
+        Me.btn_playback = New System.Windows.Forms.Button()
         Me.Label3 = New System.Windows.Forms.Label()
         Me.MenuStrip1 = New System.Windows.Forms.MenuStrip()
         Me.FileToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
@@ -40,39 +40,39 @@ Partial Class Form2_5
         Me.btn_back = New System.Windows.Forms.Button()
         Me.btn_exit = New System.Windows.Forms.Button()
         Me.Label1 = New System.Windows.Forms.Label()
-        Me.Button4 = New System.Windows.Forms.Button()
+        Me.btn_stop_playback = New System.Windows.Forms.Button()
         Me.Label5 = New System.Windows.Forms.Label()
         Me.MenuStrip1.SuspendLayout()
         Me.SuspendLayout()
         '
-        'Button1
+        'btn_record
         '
-        Me.Button1.Location = New System.Drawing.Point(12, 179)
-        Me.Button1.Name = "Button1"
-        Me.Button1.Size = New System.Drawing.Size(85, 23)
-        Me.Button1.TabIndex = 0
-        Me.Button1.Text = "RECORD"
-        Me.Button1.UseVisualStyleBackColor = True
+        Me.btn_record.Location = New System.Drawing.Point(12, 179)
+        Me.btn_record.Name = "btn_record"
+        Me.btn_record.Size = New System.Drawing.Size(85, 23)
+        Me.btn_record.TabIndex = 0
+        Me.btn_record.Text = "RECORD"
+        Me.btn_record.UseVisualStyleBackColor = True
         '
-        'Button2
+        'btn_stop
         '
-        Me.Button2.Enabled = False
-        Me.Button2.Location = New System.Drawing.Point(103, 179)
-        Me.Button2.Name = "Button2"
-        Me.Button2.Size = New System.Drawing.Size(85, 23)
-        Me.Button2.TabIndex = 1
-        Me.Button2.Text = "STOP"
-        Me.Button2.UseVisualStyleBackColor = True
+        Me.btn_stop.Enabled = False
+        Me.btn_stop.Location = New System.Drawing.Point(103, 179)
+        Me.btn_stop.Name = "btn_stop"
+        Me.btn_stop.Size = New System.Drawing.Size(85, 23)
+        Me.btn_stop.TabIndex = 1
+        Me.btn_stop.Text = "STOP"
+        Me.btn_stop.UseVisualStyleBackColor = True
         '
-        'Button3
+        'btn_playback
         '
-        Me.Button3.Enabled = False
-        Me.Button3.Location = New System.Drawing.Point(250, 179)
-        Me.Button3.Name = "Button3"
-        Me.Button3.Size = New System.Drawing.Size(82, 23)
-        Me.Button3.TabIndex = 2
-        Me.Button3.Text = "PLAYBACK"
-        Me.Button3.UseVisualStyleBackColor = True
+        Me.btn_playback.Enabled = False
+        Me.btn_playback.Location = New System.Drawing.Point(250, 179)
+        Me.btn_playback.Name = "btn_playback"
+        Me.btn_playback.Size = New System.Drawing.Size(82, 23)
+        Me.btn_playback.TabIndex = 2
+        Me.btn_playback.Text = "PLAYBACK"
+        Me.btn_playback.UseVisualStyleBackColor = True
         '
         'Label3
         '
@@ -205,15 +205,15 @@ Partial Class Form2_5
         Me.Label1.TabIndex = 3
         Me.Label1.Text = "Click RECORD to start recording your voice"
         '
-        'Button4
+        'btn_stop_playback
         '
-        Me.Button4.Enabled = False
-        Me.Button4.Location = New System.Drawing.Point(338, 179)
-        Me.Button4.Name = "Button4"
-        Me.Button4.Size = New System.Drawing.Size(85, 23)
-        Me.Button4.TabIndex = 19
-        Me.Button4.Text = "Stop Playpack"
-        Me.Button4.UseVisualStyleBackColor = True
+        Me.btn_stop_playback.Enabled = False
+        Me.btn_stop_playback.Location = New System.Drawing.Point(338, 179)
+        Me.btn_stop_playback.Name = "btn_stop_playback"
+        Me.btn_stop_playback.Size = New System.Drawing.Size(85, 23)
+        Me.btn_stop_playback.TabIndex = 19
+        Me.btn_stop_playback.Text = "Stop Playpack"
+        Me.btn_stop_playback.UseVisualStyleBackColor = True
         '
         'Label5
         '
@@ -230,7 +230,7 @@ Partial Class Form2_5
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(434, 273)
         Me.Controls.Add(Me.Label5)
-        Me.Controls.Add(Me.Button4)
+        Me.Controls.Add(Me.btn_stop_playback)
         Me.Controls.Add(Me.btn_exit)
         Me.Controls.Add(Me.btn_back)
         Me.Controls.Add(Me.btn_next)
@@ -239,9 +239,9 @@ Partial Class Form2_5
         Me.Controls.Add(Me.Label3)
         Me.Controls.Add(Me.MenuStrip1)
         Me.Controls.Add(Me.Label1)
-        Me.Controls.Add(Me.Button3)
-        Me.Controls.Add(Me.Button2)
-        Me.Controls.Add(Me.Button1)
+        Me.Controls.Add(Me.btn_playback)
+        Me.Controls.Add(Me.btn_stop)
+        Me.Controls.Add(Me.btn_record)
         Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
         Me.MaximizeBox = False
         Me.Name = "Form2_5"
@@ -252,9 +252,9 @@ Partial Class Form2_5
         Me.PerformLayout()
 
     End Sub
-    Friend WithEvents Button1 As System.Windows.Forms.Button
-    Friend WithEvents Button2 As System.Windows.Forms.Button
-    Friend WithEvents Button3 As System.Windows.Forms.Button
+    Friend WithEvents btn_record As System.Windows.Forms.Button
+    Friend WithEvents btn_stop As System.Windows.Forms.Button
+    Friend WithEvents btn_playback As System.Windows.Forms.Button
     Friend WithEvents Label3 As System.Windows.Forms.Label
     Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
     Friend WithEvents FileToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
@@ -272,6 +272,6 @@ Partial Class Form2_5
     Friend WithEvents btn_back As System.Windows.Forms.Button
     Friend WithEvents btn_exit As System.Windows.Forms.Button
     Friend WithEvents Label1 As System.Windows.Forms.Label
-    Friend WithEvents Button4 As System.Windows.Forms.Button
+    Friend WithEvents btn_stop_playback As System.Windows.Forms.Button
     Friend WithEvents Label5 As System.Windows.Forms.Label
 End Class

@@ -4,12 +4,12 @@ Public Class Form2_5
 
     Private Declare Function mciSendString Lib "winmm.dll" Alias "mciSendStringA" (ByVal lpstrCommand As String, ByVal lpstrReturnString As String, ByVal uReturnLength As Integer, ByVal hwndCallback As Integer) As Integer
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+    Private Sub btn_record_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_record.Click
         Try
-            Button1.Enabled = False
-            Button1.Text = "RECORDING"
-            Button2.Enabled = True
-            ' The "recsound" alias is shared with the save and close in Button2_Click. It must be
+            btn_record.Enabled = False
+            btn_record.Text = "RECORDING"
+            btn_stop.Enabled = True
+            ' The "recsound" alias is shared with the save and close in btn_stop_Click. It must be
             ' opened before "record".
             mciSendString("open new Type waveaudio Alias recsound", "", 0, 0)
             mciSendString("record recsound", "", 0, 0)
@@ -18,9 +18,9 @@ Public Class Form2_5
         End Try
     End Sub
 
-    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
-        Button1.Enabled = True
-        Button3.Enabled = True
+    Private Sub btn_stop_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_stop.Click
+        btn_record.Enabled = True
+        btn_playback.Enabled = True
         ' The folder must exist before MCI saves into it. CreateDirectory does nothing if the
         ' folder is already there.
         My.Computer.FileSystem.CreateDirectory(My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\noisy_emailer")
@@ -32,8 +32,8 @@ Public Class Form2_5
         Dim saved As Integer = mciSendString("save recsound " & data.txt_data1.Text, "", 0, 0)
         ' Closing frees the alias, so the next RECORD can open "recsound" again.
         mciSendString("close recsound", "", 0, 0)
-        Button2.Enabled = False
-        Button1.Text = "RECORD"
+        btn_stop.Enabled = False
+        btn_record.Text = "RECORD"
         If saved <> 0 Then
             MsgBox("Your recording could not be saved.", , "Noisy Emailer - ERROR")
             Exit Sub
@@ -42,12 +42,12 @@ Public Class Form2_5
         data.txt_data5.Text = "1"
     End Sub
 
-    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
+    Private Sub btn_playback_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_playback.Click
         Try
-            Button3.Enabled = False
-            Button4.Enabled = True
-            Button2.Enabled = False
-            Button1.Enabled = False
+            btn_playback.Enabled = False
+            btn_stop_playback.Enabled = True
+            btn_stop.Enabled = False
+            btn_record.Enabled = False
             If My.Computer.FileSystem.FileExists(data.txt_data1.Text) = False Then
                 MsgBox("You have not recorded a file to playback", , "Noisy Emailer - ERROR")
                 Exit Sub
@@ -135,11 +135,11 @@ Public Class Form2_5
         End
     End Sub
 
-    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
+    Private Sub btn_stop_playback_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_stop_playback.Click
         My.Computer.Audio.Stop()
-        Button1.Enabled = True
-        Button3.Enabled = True
-        Button4.Enabled = False
+        btn_record.Enabled = True
+        btn_playback.Enabled = True
+        btn_stop_playback.Enabled = False
     End Sub
 
     Private Declare Function GetShortPathName Lib "kernel32" _

@@ -36,7 +36,7 @@ Partial Class Form_sr
         Me.menu_home_page = New System.Windows.Forms.ToolStripMenuItem()
         Me.lblStatus = New System.Windows.Forms.Label()
         Me.Label1 = New System.Windows.Forms.Label()
-        Me.Label4 = New System.Windows.Forms.Label()
+        Me.lblProfile = New System.Windows.Forms.Label()
         Me.Label5 = New System.Windows.Forms.Label()
         Me.Label6 = New System.Windows.Forms.Label()
         Me.Label7 = New System.Windows.Forms.Label()
@@ -169,16 +169,16 @@ Partial Class Form_sr
         Me.Label1.TabIndex = 28
         Me.Label1.Text = "Please make sure that you have trained your"
         '
-        'Label4
+        'lblProfile
         '
-        Me.Label4.AutoSize = True
-        Me.Label4.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Underline, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Label4.ForeColor = System.Drawing.SystemColors.Desktop
-        Me.Label4.Location = New System.Drawing.Point(228, 134)
-        Me.Label4.Name = "Label4"
-        Me.Label4.Size = New System.Drawing.Size(136, 13)
-        Me.Label4.TabIndex = 30
-        Me.Label4.Text = "Speech Recognition Profile"
+        Me.lblProfile.AutoSize = True
+        Me.lblProfile.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Underline, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblProfile.ForeColor = System.Drawing.SystemColors.Desktop
+        Me.lblProfile.Location = New System.Drawing.Point(228, 134)
+        Me.lblProfile.Name = "lblProfile"
+        Me.lblProfile.Size = New System.Drawing.Size(136, 13)
+        Me.lblProfile.TabIndex = 30
+        Me.lblProfile.Text = "Speech Recognition Profile"
         '
         'Label5
         '
@@ -246,7 +246,7 @@ Partial Class Form_sr
         Me.Controls.Add(Me.Label7)
         Me.Controls.Add(Me.Label6)
         Me.Controls.Add(Me.Label5)
-        Me.Controls.Add(Me.Label4)
+        Me.Controls.Add(Me.lblProfile)
         Me.Controls.Add(Me.Label1)
         Me.Controls.Add(Me.lblStatus)
         Me.Controls.Add(Me.btn_exit)
@@ -279,7 +279,7 @@ Partial Class Form_sr
     Friend WithEvents menu_home_page As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents lblStatus As System.Windows.Forms.Label
     Friend WithEvents Label1 As System.Windows.Forms.Label
-    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents lblProfile As System.Windows.Forms.Label
     Friend WithEvents Label5 As System.Windows.Forms.Label
     Friend WithEvents Label6 As System.Windows.Forms.Label
     Friend WithEvents Label7 As System.Windows.Forms.Label

@@ -49,7 +49,7 @@ Public Class Form_sr
 
     End Sub
 
-    Private Sub Label4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label4.Click
+    Private Sub lblProfile_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lblProfile.Click
         Dim p As System.Diagnostics.Process = New System.Diagnostics.Process
         p.StartInfo.FileName = "http://product.example/support/sr/profile.php"
         p.Start()
@@ -184,11 +184,11 @@ Public Class Form_sr
     ''' <summary>
     ''' This changes the whole form's cursor, so MouseLeave must restore it.
     ''' </summary>
-    Private Sub Label4_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles Label4.MouseHover
+    Private Sub lblProfile_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblProfile.MouseHover
         Me.Cursor = System.Windows.Forms.Cursors.Hand
     End Sub
 
-    Private Sub Label4_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles Label4.MouseLeave
+    Private Sub lblProfile_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblProfile.MouseLeave
         Me.Cursor = System.Windows.Forms.Cursors.Default
     End Sub
 

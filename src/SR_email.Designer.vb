@@ -30,9 +30,9 @@ Partial Class sr_email
         Me.box_cc = New System.Windows.Forms.TextBox()
         Me.Label6 = New System.Windows.Forms.Label()
         Me.box_attachment = New System.Windows.Forms.TextBox()
-        Me.Button2 = New System.Windows.Forms.Button()
+        Me.btn_browse = New System.Windows.Forms.Button()
         Me.btn_exit = New System.Windows.Forms.Button()
-        Me.Button1 = New System.Windows.Forms.Button()
+        Me.btn_back = New System.Windows.Forms.Button()
         Me.BackToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.Label3 = New System.Windows.Forms.Label()
         Me.Label2 = New System.Windows.Forms.Label()
@@ -118,14 +118,14 @@ Partial Class sr_email
         Me.box_attachment.Size = New System.Drawing.Size(179, 20)
         Me.box_attachment.TabIndex = 121
         '
-        'Button2
+        'btn_browse
         '
-        Me.Button2.Location = New System.Drawing.Point(331, 302)
-        Me.Button2.Name = "Button2"
-        Me.Button2.Size = New System.Drawing.Size(75, 23)
-        Me.Button2.TabIndex = 123
-        Me.Button2.Text = "Browse"
-        Me.Button2.UseVisualStyleBackColor = True
+        Me.btn_browse.Location = New System.Drawing.Point(331, 302)
+        Me.btn_browse.Name = "btn_browse"
+        Me.btn_browse.Size = New System.Drawing.Size(75, 23)
+        Me.btn_browse.TabIndex = 123
+        Me.btn_browse.Text = "Browse"
+        Me.btn_browse.UseVisualStyleBackColor = True
         '
         'btn_exit
         '
@@ -136,14 +136,14 @@ Partial Class sr_email
         Me.btn_exit.Text = "Exit"
         Me.btn_exit.UseVisualStyleBackColor = True
         '
-        'Button1
+        'btn_back
         '
-        Me.Button1.Location = New System.Drawing.Point(286, 365)
-        Me.Button1.Name = "Button1"
-        Me.Button1.Size = New System.Drawing.Size(75, 23)
-        Me.Button1.TabIndex = 128
-        Me.Button1.Text = "Back"
-        Me.Button1.UseVisualStyleBackColor = True
+        Me.btn_back.Location = New System.Drawing.Point(286, 365)
+        Me.btn_back.Name = "btn_back"
+        Me.btn_back.Size = New System.Drawing.Size(75, 23)
+        Me.btn_back.TabIndex = 128
+        Me.btn_back.Text = "Back"
+        Me.btn_back.UseVisualStyleBackColor = True
         '
         'BackToolStripMenuItem
         '
@@ -268,9 +268,9 @@ Partial Class sr_email
         Me.Controls.Add(Me.box_cc)
         Me.Controls.Add(Me.Label6)
         Me.Controls.Add(Me.box_attachment)
-        Me.Controls.Add(Me.Button2)
+        Me.Controls.Add(Me.btn_browse)
         Me.Controls.Add(Me.btn_exit)
-        Me.Controls.Add(Me.Button1)
+        Me.Controls.Add(Me.btn_back)
         Me.Controls.Add(Me.Label3)
         Me.Controls.Add(Me.Label2)
         Me.Controls.Add(Me.Label1)
@@ -298,9 +298,9 @@ Partial Class sr_email
     Friend WithEvents box_cc As System.Windows.Forms.TextBox
     Friend WithEvents Label6 As System.Windows.Forms.Label
     Friend WithEvents box_attachment As System.Windows.Forms.TextBox
-    Friend WithEvents Button2 As System.Windows.Forms.Button
+    Friend WithEvents btn_browse As System.Windows.Forms.Button
     Friend WithEvents btn_exit As System.Windows.Forms.Button
-    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents btn_back As System.Windows.Forms.Button
     Friend WithEvents BackToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents Label3 As System.Windows.Forms.Label
     Friend WithEvents Label2 As System.Windows.Forms.Label

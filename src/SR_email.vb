@@ -152,7 +152,7 @@ Public Class sr_email
         End
     End Sub
 
-    Private Sub Button1_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+    Private Sub btn_back_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_back.Click
 
         Me.Hide()
 
@@ -165,7 +165,7 @@ Public Class sr_email
 
     End Sub
 
-    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
+    Private Sub btn_browse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_browse.Click
 
         openFD.Title = "Noisy Emailer - Browse for attachment"
         openFD.FileName = ""

@@ -39,10 +39,10 @@ Partial Class step_3
         Me.AboutToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.OnlineSupportToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.NoisyEmailerHomepageToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.Button1 = New System.Windows.Forms.Button()
+        Me.btn_back = New System.Windows.Forms.Button()
         Me.btn_exit = New System.Windows.Forms.Button()
         Me.openFD = New System.Windows.Forms.OpenFileDialog()
-        Me.Button2 = New System.Windows.Forms.Button()
+        Me.btn_browse = New System.Windows.Forms.Button()
         Me.box_attachment = New System.Windows.Forms.TextBox()
         Me.Label6 = New System.Windows.Forms.Label()
         Me.box_cc = New System.Windows.Forms.TextBox()
@@ -196,14 +196,14 @@ Partial Class step_3
         Me.NoisyEmailerHomepageToolStripMenuItem.Size = New System.Drawing.Size(201, 22)
         Me.NoisyEmailerHomepageToolStripMenuItem.Text = "Noisy Emailer homepage"
         '
-        'Button1
+        'btn_back
         '
-        Me.Button1.Location = New System.Drawing.Point(287, 462)
-        Me.Button1.Name = "Button1"
-        Me.Button1.Size = New System.Drawing.Size(75, 23)
-        Me.Button1.TabIndex = 11
-        Me.Button1.Text = "Back"
-        Me.Button1.UseVisualStyleBackColor = True
+        Me.btn_back.Location = New System.Drawing.Point(287, 462)
+        Me.btn_back.Name = "btn_back"
+        Me.btn_back.Size = New System.Drawing.Size(75, 23)
+        Me.btn_back.TabIndex = 11
+        Me.btn_back.Text = "Back"
+        Me.btn_back.UseVisualStyleBackColor = True
         '
         'btn_exit
         '
@@ -218,14 +218,14 @@ Partial Class step_3
         '
         Me.openFD.FileName = "OpenFileDialog1"
         '
-        'Button2
+        'btn_browse
         '
-        Me.Button2.Location = New System.Drawing.Point(332, 399)
-        Me.Button2.Name = "Button2"
-        Me.Button2.Size = New System.Drawing.Size(75, 23)
-        Me.Button2.TabIndex = 9
-        Me.Button2.Text = "Browse"
-        Me.Button2.UseVisualStyleBackColor = True
+        Me.btn_browse.Location = New System.Drawing.Point(332, 399)
+        Me.btn_browse.Name = "btn_browse"
+        Me.btn_browse.Size = New System.Drawing.Size(75, 23)
+        Me.btn_browse.TabIndex = 9
+        Me.btn_browse.Text = "Browse"
+        Me.btn_browse.UseVisualStyleBackColor = True
         '
         'box_attachment
         '
@@ -288,9 +288,9 @@ Partial Class step_3
         Me.Controls.Add(Me.box_cc)
         Me.Controls.Add(Me.Label6)
         Me.Controls.Add(Me.box_attachment)
-        Me.Controls.Add(Me.Button2)
+        Me.Controls.Add(Me.btn_browse)
         Me.Controls.Add(Me.btn_exit)
-        Me.Controls.Add(Me.Button1)
+        Me.Controls.Add(Me.btn_back)
         Me.Controls.Add(Me.Label5)
         Me.Controls.Add(Me.Label4)
         Me.Controls.Add(Me.Label3)
@@ -331,10 +331,10 @@ Partial Class step_3
     Friend WithEvents AboutToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents OnlineSupportToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents NoisyEmailerHomepageToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents btn_back As System.Windows.Forms.Button
     Friend WithEvents btn_exit As System.Windows.Forms.Button
     Friend WithEvents openFD As System.Windows.Forms.OpenFileDialog
-    Friend WithEvents Button2 As System.Windows.Forms.Button
+    Friend WithEvents btn_browse As System.Windows.Forms.Button
     Friend WithEvents box_attachment As System.Windows.Forms.TextBox
     Friend WithEvents Label6 As System.Windows.Forms.Label
     Friend WithEvents box_cc As System.Windows.Forms.TextBox

@@ -141,7 +141,7 @@ Public Class step_3
         End
     End Sub
 
-    Private Sub Button1_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+    Private Sub btn_back_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_back.Click
         Me.Hide()
         Form2_5.Show()
     End Sub
@@ -150,7 +150,7 @@ Public Class step_3
 
     End Sub
 
-    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
+    Private Sub btn_browse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_browse.Click
 
         openFD.Title = "Noisy Emailer - Browse for attachment"
         openFD.FileName = ""

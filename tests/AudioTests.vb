@@ -5,9 +5,9 @@ Public Class AudioTests
     Private Shared Function Record() As Double
         Wizard.Form2_5.Show()
         Dim clock = Stopwatch.StartNew()
-        Wizard.Form2_5.Button1.PerformClick()
+        Wizard.Form2_5.btn_record.PerformClick()
         Pump(Function() clock.ElapsedMilliseconds >= 1000)
-        Wizard.Form2_5.Button2.PerformClick()
+        Wizard.Form2_5.btn_stop.PerformClick()
         Return clock.Elapsed.TotalSeconds
     End Function
 
@@ -23,11 +23,11 @@ Public Class AudioTests
                 Assert.Equal(44 + BitConverter.ToInt32(wav, 40), wav.Length)
                 Assert.InRange(BitConverter.ToInt32(wav, 40) / BitConverter.ToInt32(wav, 28), seconds - 0.3, seconds)
                 Assert.Equal("1", Wizard.data.txt_data5.Text)
-                Wizard.Form2_5.Button3.PerformClick()
-                Assert.False(Wizard.Form2_5.Button3.Enabled)
-                Wizard.Form2_5.Button4.PerformClick()
+                Wizard.Form2_5.btn_playback.PerformClick()
+                Assert.False(Wizard.Form2_5.btn_playback.Enabled)
+                Wizard.Form2_5.btn_stop_playback.PerformClick()
                 Assert.Empty(Boxes)
-                Assert.True(Wizard.Form2_5.Button3.Enabled)
+                Assert.True(Wizard.Form2_5.btn_playback.Enabled)
             End Sub)
     End Sub
 

@@ -17,18 +17,18 @@ Public Class NavigationTests
                 Wizard.Form_select.rdobtn1.Checked = True
                 Move(Wizard.Form_select.btn_next, "Form_sr")
                 Move(Wizard.Form_sr.btn_next, "sr_email")
-                Move(Wizard.sr_email.Button1, "Form_sr")
+                Move(Wizard.sr_email.btn_back, "Form_sr")
                 Move(Wizard.Form_sr.btn_back, "Form_select")
                 Move(Wizard.Form_select.btn_back, "Form2")
                 Move(Wizard.Form2.btn_next, "Form_select")
                 Wizard.Form_select.rdobtn2.Checked = True
                 Move(Wizard.Form_select.btn_next, "Form2_5")
-                Wizard.Form2_5.Button1.PerformClick()
-                Wizard.Form2_5.Button2.PerformClick()
+                Wizard.Form2_5.btn_record.PerformClick()
+                Wizard.Form2_5.btn_stop.PerformClick()
                 Move(Wizard.Form2_5.btn_next, "step_3")
                 Move(Wizard.step_3.NextToolStripMenuItem, "step_4")
                 Move(Wizard.step_4.BackToolStripMenuItem, "step_3")
-                Move(Wizard.step_3.Button1, "Form2_5")
+                Move(Wizard.step_3.btn_back, "Form2_5")
                 Move(Wizard.Form2_5.btn_back, "Form_select")
             End Sub)
     End Sub
