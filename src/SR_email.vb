@@ -62,14 +62,11 @@ Public Class sr_email
             SMTPserver.Host = "mail.product.example"
             SMTPserver.Port = "25"
 
-            Dim attachment As String
-
             If box_attachment.Text = "" Then
             Else
-                attachment = box_attachment.Text()
                 ' The file is opened here, so a missing path throws and reaches the Catch. Any
                 ' kind of file may be chosen, so it goes as binary data.
-                mail.Attachments.Add(New Attachment(attachment, System.Net.Mime.MediaTypeNames.Application.Octet))
+                mail.Attachments.Add(New Attachment(box_attachment.Text, System.Net.Mime.MediaTypeNames.Application.Octet))
             End If
 
             Try
@@ -143,9 +140,6 @@ Public Class sr_email
 
     Private Sub sr_email_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
-        Dim BackgroundWorker_run As Boolean = False
-
-
     End Sub
 
     Private Sub btn_exit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_exit.Click
@@ -174,14 +168,7 @@ Public Class sr_email
         ' above, so the attachment box is cleared.
         openFD.ShowDialog()
 
-        Dim value As String
-        Dim files As String
-
-        value = openFD.FileName
-
-        files = value
-
-        box_attachment.Text = files
+        box_attachment.Text = openFD.FileName
 
     End Sub
 

@@ -66,20 +66,14 @@ Public Class step_3
             ' The string is converted to Integer when assigned.
             oSmtp.Port = "25"
 
-            Dim attachment_file_in3 As String
-            ' This path comes from the data form and is attached on every send, after any extra
-            ' file.
-            attachment_file_in3 = data.txt_data1.Text
-
-            Dim attachment_file_in4 As String
             'If they want to add an additional attachment, then add it in!
             If box_attachment.Text <> "" Then
-                attachment_file_in4 = box_attachment.Text
-                oMsg.Attachments.Add(New Attachment(attachment_file_in4, "application/octet-stream"))
+                oMsg.Attachments.Add(New Attachment(box_attachment.Text, "application/octet-stream"))
             End If
 
-            ' A missing or locked file throws here, before anything is sent.
-            oMsg.Attachments.Add(New Attachment(attachment_file_in3, "audio/wav"))
+            ' The recording's path comes from the data form and is attached on every send, after
+            ' any extra file. A missing or locked file throws here, before anything is sent.
+            oMsg.Attachments.Add(New Attachment(data.txt_data1.Text, "audio/wav"))
             Try
                 oSmtp.Send(oMsg)
             Finally
@@ -134,7 +128,6 @@ Public Class step_3
     End Sub
 
     Private Sub step_3_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Dim debug As Boolean = False
     End Sub
 
     Private Sub btn_exit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_exit.Click
@@ -158,9 +151,7 @@ Public Class step_3
         ' The dialog result is not checked. On Cancel the FileName stays empty from the reset
         ' above, so the box is cleared and no extra file gets attached.
         openFD.ShowDialog()
-        Dim filename_extra As String
-        filename_extra = openFD.FileName
-        box_attachment.Text = filename_extra
+        box_attachment.Text = openFD.FileName
 
 
     End Sub
