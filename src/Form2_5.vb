@@ -77,13 +77,13 @@ Public Class Form2_5
 
     Private Sub menu_support_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles menu_support.Click
         Dim proc As New Process
-        proc.StartInfo.FileName = ("http://vendor.example/support")
+        proc.StartInfo.FileName = "http://vendor.example/support"
         proc.Start()
     End Sub
 
     Private Sub menu_home_page_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles menu_home_page.Click
         Dim proc As New Process
-        proc.StartInfo.FileName = ("http://vendor.example/")
+        proc.StartInfo.FileName = "http://vendor.example/"
         proc.Start()
     End Sub
 

@@ -60,7 +60,7 @@ Public Class sr_email
             SMTPserver.Credentials = New Net.NetworkCredential(Configuration.ConfigurationManager.AppSettings("sr_email.SmtpUser"), Configuration.ConfigurationManager.AppSettings("sr_email.SmtpPassword"))
             SMTPserver.EnableSsl = True
             SMTPserver.Host = "mail.product.example"
-            SMTPserver.Port = "25"
+            SMTPserver.Port = 25
 
             If box_attachment.Text = "" Then
             Else

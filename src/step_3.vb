@@ -63,8 +63,7 @@ Public Class step_3
             oSmtp.Credentials = New System.Net.NetworkCredential(Configuration.ConfigurationManager.AppSettings("step_3.SmtpUser"), Configuration.ConfigurationManager.AppSettings("step_3.SmtpPassword"))
             oSmtp.EnableSsl = True
             oSmtp.Host = "mail.audiomail.example"
-            ' The string is converted to Integer when assigned.
-            oSmtp.Port = "25"
+            oSmtp.Port = 25
 
             'If they want to add an additional attachment, then add it in!
             If box_attachment.Text <> "" Then
